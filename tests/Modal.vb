@@ -1,0 +1,58 @@
+' No test runs beside another: the forms share one display.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Opens the dialog form as DBConnectionDialog makes it, and answers the modal windows that an
+''' action opens.
+''' </summary>
+Friend Module Modal
+
+    ''' <summary>
+    ''' The dialog form for a type, with a string set, shown without a modal loop.
+    ''' </summary>
+    Function ShownForm(ByVal type As ConnectionType, Optional ByVal connectionString As String = "") As DBConnectionDialogForm
+        Dim form As New DBConnectionDialogForm
+        form.ConnectionType = type
+        form.ConnectionString = connectionString
+        form.Show()
+        Return form
+    End Function
+
+    Function EditorOf(Of T As ConnectionEditorBase)(ByVal form As DBConnectionDialogForm) As T
+        Return DirectCast(form.BodyPanel.Controls(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Runs show while a timer hands each modal window that opens to answer, once.
+    ''' </summary>
+    Function Answering(Of T)(ByVal show As Func(Of T), ByVal answer As Action(Of Form)) As T
+        Dim answered As New List(Of Form)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If f.Visible AndAlso f.Modal AndAlso Not answered.Contains(f) Then
+                            answered.Add(f)
+                            answer(f)
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            Return show()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Runs show, closing each message box that it opens, and returns the boxes' captions. The
+    ''' dialog form is left to close itself.
+    ''' </summary>
+    Function Captions(Of T)(ByVal show As Func(Of T), ByRef result As T) As List(Of String)
+        Dim shown As New List(Of String)
+        result = Answering(show, Sub(f)
+                                     If TypeOf f Is DBConnectionDialogForm Then Return
+                                     shown.Add(f.Text)
+                                     f.Close()
+                                 End Sub)
+        Return shown
+    End Function
+End Module
