@@ -155,7 +155,7 @@ Public Class ODBCConnectionEditor
 	Private Sub DSN_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DSNCombo.Validated, PasswordTextBox.Validated, UserNameTextBox.Validated
 		' The text box is rebuilt from DSN, UID and PWD only.
 		Dim csb As New Odbc.OdbcConnectionStringBuilder
-		csb.Dsn = DSNCombo.SelectedValue
+		csb.Dsn = DSNCombo.Text
 		csb.Add("UID", UserNameTextBox.Text)
 		csb.Add("PWD", PasswordTextBox.Text)
 		CnnStrDSNTextBox.Text = PrettyFormat(csb.ConnectionString)
@@ -191,7 +191,7 @@ Public Class ODBCConnectionEditor
 
 	Private Sub DriversCombo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DriversCombo.Validated
 		Dim csb As New Odbc.OdbcConnectionStringBuilder
-		csb.Driver = Embracket(DriversCombo.SelectedValue)
+		csb.Driver = Embracket(DriversCombo.Text)
 		CnnStrTextBox.Text = PrettyFormat(csb.ConnectionString)
 	End Sub
 

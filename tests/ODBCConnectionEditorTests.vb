@@ -67,6 +67,22 @@ Public Class ODBCConnectionEditorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LeavingTheFieldsWithNoDsnOrDriverChosenRebuildsTheStrings()
+        Using form = ShownForm(ConnectionType.ODBC)
+            Dim editor = EditorOf(Of ODBCConnectionEditor)(form)
+            editor.DSNCombo.SelectedIndex = -1
+            editor.DriversCombo.SelectedIndex = -1
+            editor.UserNameTextBox.Text = "joe"
+            form.ValidateChildren()
+            Dim rebuilt As New OdbcConnectionStringBuilder(editor.CnnStrDSNTextBox.Text)
+            Assert.Equal("joe", rebuilt("UID"))
+            editor.MainTabControl.SelectedTab = editor.DSNLessTabPage
+            form.ValidateChildren()
+            Assert.Equal("", New OdbcConnectionStringBuilder(editor.CnnStrTextBox.Text).Driver)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("Dsn=TestLite", True)>
     <InlineData("Dsn=NoSuchDsn", False)>
