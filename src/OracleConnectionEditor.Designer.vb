@@ -32,7 +32,7 @@ Partial Class OracleConnectionEditor
         'TableLayoutPanel1
         '
         Me.TableLayoutPanel1.ColumnCount = 2
-        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 68.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.Label1, 0, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.DataSourceTextBox, 1, 1)
@@ -58,7 +58,7 @@ Partial Class OracleConnectionEditor
         Me.Label1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Label1.Location = New System.Drawing.Point(3, 13)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(62, 26)
+        Me.Label1.Size = New System.Drawing.Size(74, 26)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Data Source:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -67,9 +67,9 @@ Partial Class OracleConnectionEditor
         '
         Me.DataSourceTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataSourceTextBox.Location = New System.Drawing.Point(71, 16)
+        Me.DataSourceTextBox.Location = New System.Drawing.Point(83, 16)
         Me.DataSourceTextBox.Name = "DataSourceTextBox"
-        Me.DataSourceTextBox.Size = New System.Drawing.Size(256, 20)
+        Me.DataSourceTextBox.Size = New System.Drawing.Size(244, 20)
         Me.DataSourceTextBox.TabIndex = 0
         '
         'Label2
@@ -78,7 +78,7 @@ Partial Class OracleConnectionEditor
         Me.Label2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Label2.Location = New System.Drawing.Point(3, 39)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(62, 26)
+        Me.Label2.Size = New System.Drawing.Size(74, 26)
         Me.Label2.TabIndex = 0
         Me.Label2.Text = "User:"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -87,9 +87,9 @@ Partial Class OracleConnectionEditor
         '
         Me.UserTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.UserTextBox.Location = New System.Drawing.Point(71, 42)
+        Me.UserTextBox.Location = New System.Drawing.Point(83, 42)
         Me.UserTextBox.Name = "UserTextBox"
-        Me.UserTextBox.Size = New System.Drawing.Size(256, 20)
+        Me.UserTextBox.Size = New System.Drawing.Size(244, 20)
         Me.UserTextBox.TabIndex = 1
         '
         'Label3
@@ -98,7 +98,7 @@ Partial Class OracleConnectionEditor
         Me.Label3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Label3.Location = New System.Drawing.Point(3, 65)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(62, 26)
+        Me.Label3.Size = New System.Drawing.Size(74, 26)
         Me.Label3.TabIndex = 0
         Me.Label3.Text = "Password:"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -107,9 +107,9 @@ Partial Class OracleConnectionEditor
         '
         Me.PasswordTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.PasswordTextBox.Location = New System.Drawing.Point(71, 68)
+        Me.PasswordTextBox.Location = New System.Drawing.Point(83, 68)
         Me.PasswordTextBox.Name = "PasswordTextBox"
-        Me.PasswordTextBox.Size = New System.Drawing.Size(256, 20)
+        Me.PasswordTextBox.Size = New System.Drawing.Size(244, 20)
         Me.PasswordTextBox.TabIndex = 2
         Me.PasswordTextBox.UseSystemPasswordChar = True
         '
