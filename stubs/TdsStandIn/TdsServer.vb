@@ -12,6 +12,7 @@ Public Class TdsServer
     Private Const PreLogin As Byte = &H12
     Private Const Login7 As Byte = &H10
     Private Const TabularResult As Byte = &H4
+    Private Const ServerName As String = "TdsStandIn"
 
     Private ReadOnly _Listener As TcpListener
     Private ReadOnly _User, _Password, _Database As String
@@ -120,21 +121,21 @@ Public Class TdsServer
         If user = _User AndAlso password = _Password AndAlso database = _Database Then
             ' LOGINACK: interface, TDS 7.4, program name and version.
             tokens.Write(CByte(&HAD))
-            tokens.Write(CShort(1 + 4 + 1 + 2 * "TdsStandIn".Length + 4))
+            tokens.Write(CShort(1 + 4 + 1 + 2 * ServerName.Length + 4))
             tokens.Write(New Byte() {1, &H74, 0, 0, 4})
-            WriteBVarChar(tokens, "TdsStandIn")
+            WriteBVarChar(tokens, ServerName)
             tokens.Write(New Byte() {15, 0, 7, &HD0})
             WriteDone(tokens, 0)
         Else
             ' ERROR 18456, class 14: login failed.
             Dim text As String = "Login failed for user '" & user & "'."
             tokens.Write(CByte(&HAA))
-            tokens.Write(CShort(4 + 1 + 1 + 2 + 2 * text.Length + 1 + 2 * "TdsStandIn".Length + 1 + 4))
+            tokens.Write(CShort(4 + 1 + 1 + 2 + 2 * text.Length + 1 + 2 * ServerName.Length + 1 + 4))
             tokens.Write(18456)
             tokens.Write(New Byte() {1, 14})
             tokens.Write(CShort(text.Length))
             tokens.Write(Encoding.Unicode.GetBytes(text))
-            WriteBVarChar(tokens, "TdsStandIn")
+            WriteBVarChar(tokens, ServerName)
             tokens.Write(CByte(0))
             tokens.Write(1)
             WriteDone(tokens, 2)
