@@ -64,18 +64,9 @@ Public Class MSSQLConnectionEditorTests
     Public Sub PropertiesWritesTheGridsEditBackOnOKAndNotOnCancel()
         Using form = ShownForm(ConnectionType.MicrosoftSQLServer, "Data Source=dbhost")
             Dim editor = EditorOf(Of MSSQLConnectionEditor)(form)
-            Dim edit = Function(server As String, button As Func(Of AdvancedPropertiesDialog, Button)) _
-                Answering(Function()
-                              form.PropertiesButton.PerformClick()
-                              Return editor.ServerTextBox.Text
-                          End Function,
-                          Sub(f)
-                              Dim dialog = DirectCast(f, AdvancedPropertiesDialog)
-                              dialog.ConnectionProperties("Data Source") = server
-                              button(dialog).PerformClick()
-                          End Sub)
-            Assert.Equal("edited", edit("edited", Function(dialog) dialog.OK_Button))
-            Assert.Equal("edited", edit("dropped", Function(dialog) dialog.Cancel_Button))
+            Dim read = Function() editor.ServerTextBox.Text
+            Assert.Equal("edited", AfterProperties(form, "Data Source", "edited", Function(dialog) dialog.OK_Button, read))
+            Assert.Equal("edited", AfterProperties(form, "Data Source", "dropped", Function(dialog) dialog.Cancel_Button, read))
         End Using
     End Sub
 End Class

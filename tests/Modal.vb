@@ -43,6 +43,22 @@ Friend Module Modal
     End Function
 
     ''' <summary>
+    ''' Presses the form's Properties... button, sets key to value in the grid's object, presses the
+    ''' button that press picks and returns what read finds in the editor afterwards.
+    ''' </summary>
+    Function AfterProperties(ByVal form As DBConnectionDialogForm, ByVal key As String, ByVal value As String, ByVal press As Func(Of AdvancedPropertiesDialog, Button), ByVal read As Func(Of String)) As String
+        Return Answering(Function()
+                             form.PropertiesButton.PerformClick()
+                             Return read()
+                         End Function,
+                         Sub(f)
+                             Dim dialog = DirectCast(f, AdvancedPropertiesDialog)
+                             dialog.ConnectionProperties(key) = value
+                             press(dialog).PerformClick()
+                         End Sub)
+    End Function
+
+    ''' <summary>
     ''' Runs show, closing each message box that it opens, and returns the boxes' captions. The
     ''' dialog form is left to close itself.
     ''' </summary>

@@ -114,18 +114,9 @@ Public Class ODBCConnectionEditorTests
     Public Sub PropertiesWritesTheGridsEditBackOnOKAndNotOnCancel()
         Using form = ShownForm(ConnectionType.ODBC, "Dsn=TestLite;UID=joe")
             Dim editor = EditorOf(Of ODBCConnectionEditor)(form)
-            Dim edit = Function(user As String, button As Func(Of AdvancedPropertiesDialog, Button)) _
-                Answering(Function()
-                              form.PropertiesButton.PerformClick()
-                              Return editor.UserNameTextBox.Text
-                          End Function,
-                          Sub(f)
-                              Dim dialog = DirectCast(f, AdvancedPropertiesDialog)
-                              dialog.ConnectionProperties("UID") = user
-                              button(dialog).PerformClick()
-                          End Sub)
-            Assert.Equal("ann", edit("ann", Function(dialog) dialog.OK_Button))
-            Assert.Equal("ann", edit("bob", Function(dialog) dialog.Cancel_Button))
+            Dim read = Function() editor.UserNameTextBox.Text
+            Assert.Equal("ann", AfterProperties(form, "UID", "ann", Function(dialog) dialog.OK_Button, read))
+            Assert.Equal("ann", AfterProperties(form, "UID", "bob", Function(dialog) dialog.Cancel_Button, read))
         End Using
     End Sub
 End Class
