@@ -147,8 +147,9 @@ Friend Class DBConnectionDialogForm
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        ' Setting DialogResult closes the modal form. Close() would first validate every field under
+        ' Mono, and the ODBC editor's Validated handlers would rebuild its string.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click

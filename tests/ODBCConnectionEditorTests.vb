@@ -68,6 +68,17 @@ Public Class ODBCConnectionEditorTests
     End Sub
 
     <Fact>
+    Public Sub OKReturnsTheDriverStringAsTheEditorShowsIt()
+        Using dialog As New DBConnectionDialog
+            dialog.ConnectionType = ConnectionType.ODBC
+            dialog.ConnectionString = "Driver={SQLite3};Database=" & Database
+            Answering(Function() dialog.ShowDialog(), Sub(f) Call DirectCast(f, DBConnectionDialogForm).OK_Button.PerformClick())
+            Dim returned As New OdbcConnectionStringBuilder(dialog.ConnectionString)
+            Assert.Equal(Database, returned("Database"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LeavingTheFieldsWithNoDsnOrDriverChosenRebuildsTheStrings()
         Using form = ShownForm(ConnectionType.ODBC)
             Dim editor = EditorOf(Of ODBCConnectionEditor)(form)
