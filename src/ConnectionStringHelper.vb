@@ -40,9 +40,11 @@ Friend NotInheritable Class ConnectionStringHelper
     ''' <summary>
     ''' Returns the string that the driver manager completes from the one given, or "" where it
     ''' cannot connect. unixODBC reads the window argument as a structure of its own and crashes
-    ''' on a real window handle, so the handle is passed on Windows only.
+    ''' on a real window handle, so the handle is passed on Windows only. The line breaks that the
+    ''' ODBC editor puts after each ";" are removed first, as a driver reads each key as written.
     ''' </summary>
     Public Shared Function EditODBCConnection(ByVal connectionString As String, ByVal hWnd As IntPtr) As String
+        connectionString = connectionString.Replace(ControlChars.NewLine, "")
         Dim env As IntPtr = AllocEnv()
         Dim dbc As IntPtr
         Dim result As String = ""

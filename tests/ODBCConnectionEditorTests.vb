@@ -79,6 +79,19 @@ Public Class ODBCConnectionEditorTests
     End Sub
 
     <Fact>
+    Public Sub BuildCompletesTheDriverStringThatTheEditorFormatted()
+        Using form = ShownForm(ConnectionType.ODBC, "Driver={SQLite3};Database=" & Database)
+            Dim editor = EditorOf(Of ODBCConnectionEditor)(form)
+            Dim formatted As String = editor.CnnStrTextBox.Text
+            editor.BuildButton.PerformClick()
+            ' A string that the driver cannot complete leaves the box as it was.
+            Assert.NotEqual(formatted, editor.CnnStrTextBox.Text)
+            Dim built As New OdbcConnectionStringBuilder(editor.CnnStrTextBox.Text)
+            Assert.Equal(Database, built("Database"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LeavingTheFieldsWithNoDsnOrDriverChosenRebuildsTheStrings()
         Using form = ShownForm(ConnectionType.ODBC)
             Dim editor = EditorOf(Of ODBCConnectionEditor)(form)
