@@ -20,11 +20,6 @@ Public Class DialogTests
         End Property
     End Class
 
-    ' Shows the dialog and hands its form to look, then presses the button that look returns.
-    Private Function Show(ByVal dialog As DBConnectionDialog, ByVal look As Func(Of DBConnectionDialogForm, Button)) As DialogResult
-        Return Answering(Function() dialog.ShowDialog(), Sub(f) look(DirectCast(f, DBConnectionDialogForm)).PerformClick())
-    End Function
-
     <Theory>
     <InlineData(ConnectionType.MicrosoftSQLServer, GetType(MSSQLConnectionEditor))>
     <InlineData(ConnectionType.Oracle, GetType(OracleConnectionEditor))>

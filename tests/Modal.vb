@@ -43,6 +43,13 @@ Friend Module Modal
     End Function
 
     ''' <summary>
+    ''' Shows the dialog and hands its form to look, then presses the button that look returns.
+    ''' </summary>
+    Function Show(ByVal dialog As DBConnectionDialog, ByVal look As Func(Of DBConnectionDialogForm, Button)) As DialogResult
+        Return Answering(Function() dialog.ShowDialog(), Sub(f) look(DirectCast(f, DBConnectionDialogForm)).PerformClick())
+    End Function
+
+    ''' <summary>
     ''' Presses the form's Properties... button, sets key to value in the grid's object, presses the
     ''' button that press picks and returns what read finds in the editor afterwards.
     ''' </summary>

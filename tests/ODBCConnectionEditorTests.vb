@@ -72,7 +72,7 @@ Public Class ODBCConnectionEditorTests
         Using dialog As New DBConnectionDialog
             dialog.ConnectionType = ConnectionType.ODBC
             dialog.ConnectionString = "Driver={SQLite3};Database=" & Database
-            Answering(Function() dialog.ShowDialog(), Sub(f) Call DirectCast(f, DBConnectionDialogForm).OK_Button.PerformClick())
+            Show(dialog, Function(form) form.OK_Button)
             Dim returned As New OdbcConnectionStringBuilder(dialog.ConnectionString)
             Assert.Equal(Database, returned("Database"))
         End Using
