@@ -77,12 +77,12 @@ Friend Class DBConnectionDialogForm
     End Property
 
     Private Sub TestConnectionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestConnectionButton.Click
-        ' Assumes an editor exists. With no editor loaded this call has nothing to act on.
-        _CurrentEditor.TestConnection()
+        ' With no editor loaded (Custom with none set) there is nothing to act on.
+        If _CurrentEditor IsNot Nothing Then _CurrentEditor.TestConnection()
     End Sub
 
     Private Sub PropertiesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PropertiesButton.Click
-        _CurrentEditor.ShowAdvancedProperties()
+        If _CurrentEditor IsNot Nothing Then _CurrentEditor.ShowAdvancedProperties()
     End Sub
 
     Private Sub AdjustSize()
@@ -93,10 +93,11 @@ Friend Class DBConnectionDialogForm
         End If
     End Sub
     Private Sub UpdateCurrentFrame()
-        ' The old editor is removed and disposed before its replacement is added.
+        ' The old editor is removed before its replacement is added, and disposed unless it is the
+        ' caller's own, which may be set again.
         If _CurrentEditor IsNot Nothing Then
             BodyPanel.Controls.Remove(_CurrentEditor)
-            _CurrentEditor.Dispose()
+            If _CurrentEditor IsNot _CustomConnectionEditor Then _CurrentEditor.Dispose()
             _CurrentEditor = Nothing
         End If
         Select Case _CnnType

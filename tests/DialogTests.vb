@@ -42,6 +42,28 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub TheCallersEditorOutlivesBeingSetAgainAndAnotherType()
+        Dim editor As New NameEditor
+        Using dialog As New DBConnectionDialog
+            dialog.ConnectionType = ConnectionType.Custom
+            dialog.CustomConnectionEditor = editor
+            dialog.CustomConnectionEditor = editor
+            Assert.False(editor.IsDisposed)
+            dialog.ConnectionType = ConnectionType.MicrosoftSQLServer
+            Assert.False(editor.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TestAndPropertiesWithNoCustomEditorLeaveTheEmptyBodyAlone()
+        Using form = ShownForm(ConnectionType.Custom)
+            form.TestConnectionButton.PerformClick()
+            form.PropertiesButton.PerformClick()
+            Assert.Empty(form.BodyPanel.Controls)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACallersTitleWinsOverTheEditors()
         Dim title As String = Nothing
         Using dialog As New DBConnectionDialog
