@@ -93,7 +93,8 @@ Public Class ODBCConnectionEditor
 
 	''' <summary>
 	''' The lists are loaded here because the ConnectionString setter can run before Load. A DSN
-	''' takes precedence over a driver, and with neither the tab and text boxes stay as they were.
+	''' takes precedence over a driver, and with neither the string goes into the visible tab's text
+	''' box, where UpdateCSB reads it back.
 	''' </summary>
 	Private Sub UpdateControls()
 		If DSNCombo.Items.Count = 0 Then
@@ -116,6 +117,10 @@ Public Class ODBCConnectionEditor
 			ElseIf .Driver <> "" Then
 				MainTabControl.SelectedTab = DSNLessTabPage
 				DriversCombo.SelectedValue = UnEmbracket(.Driver)
+				CnnStrTextBox.Text = PrettyFormat(_csb.ConnectionString)
+			ElseIf MainTabControl.SelectedIndex = 0 Then
+				CnnStrDSNTextBox.Text = PrettyFormat(_csb.ConnectionString)
+			Else
 				CnnStrTextBox.Text = PrettyFormat(_csb.ConnectionString)
 			End If
 		End With
