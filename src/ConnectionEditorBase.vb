@@ -55,14 +55,15 @@ Public Class ConnectionEditorBase
     ''' returns Cancel.
     ''' </summary>
     Protected Function ShowAdvancedPropertiesDialog(ByRef CSB As DbConnectionStringBuilder) As DialogResult
-        Dim apd As New AdvancedPropertiesDialog
+        Using apd As New AdvancedPropertiesDialog
 
-        apd.ConnectionProperties = CSB
-        If apd.ShowDialog(Me) = DialogResult.OK Then
-            CSB.ConnectionString = apd.ConnectionProperties.ConnectionString
-            Return DialogResult.OK
-        End If
-        Return DialogResult.Cancel
+            apd.ConnectionProperties = CSB
+            If apd.ShowDialog(Me) = DialogResult.OK Then
+                CSB.ConnectionString = apd.ConnectionProperties.ConnectionString
+                Return DialogResult.OK
+            End If
+            Return DialogResult.Cancel
+        End Using
     End Function
 
 

@@ -163,8 +163,10 @@ Friend Class DBConnectionDialogForm
             .SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
             ' Black is drawn one pixel lower-right first, then white on top, giving a drop shadow.
-            .DrawString(_DialogTitle, New Font("Trebuchet MS", 12, FontStyle.Bold), Brushes.Black, New PointF(10, 10))
-            .DrawString(_DialogTitle, New Font("Trebuchet MS", 12, FontStyle.Bold), Brushes.White, New PointF(9, 9))
+            Using titleFont As New Font("Trebuchet MS", 12, FontStyle.Bold)
+                .DrawString(_DialogTitle, titleFont, Brushes.Black, New PointF(10, 10))
+                .DrawString(_DialogTitle, titleFont, Brushes.White, New PointF(9, 9))
+            End Using
         End With
     End Sub
 

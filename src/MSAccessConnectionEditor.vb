@@ -80,14 +80,15 @@ Public Class MSAccessConnectionEditor
     End Function
 
     Public Overrides Sub ShowAdvancedProperties()
-        Dim apd As New AdvancedPropertiesDialog
-        UpdateCSB()
-        ' The dialog edits a copy, so _CSB changes only on OK.
-        apd.ConnectionProperties = New OleDbConnectionStringBuilder(_CSB.ConnectionString)
-        If apd.ShowDialog(Me) = DialogResult.OK Then
-            _CSB.ConnectionString = apd.ConnectionProperties.ConnectionString
-            UpdateControls()
-        End If
+        Using apd As New AdvancedPropertiesDialog
+            UpdateCSB()
+            ' The dialog edits a copy, so _CSB changes only on OK.
+            apd.ConnectionProperties = New OleDbConnectionStringBuilder(_CSB.ConnectionString)
+            If apd.ShowDialog(Me) = DialogResult.OK Then
+                _CSB.ConnectionString = apd.ConnectionProperties.ConnectionString
+                UpdateControls()
+            End If
+        End Using
     End Sub
 
     Private Sub UpdateCSB()
@@ -95,10 +96,10 @@ Public Class MSAccessConnectionEditor
             .DataSource = DatabaseTextBox.Text
             .Item("User ID") = UserTextBox.Text
             .Item("Password") = PasswordTextBox.Text
-            ' ".accdb" gets the ACE provider, and every other extension, .mdb included, gets Jet.
-            ' With no file, the provider is left as it was.
+            ' ".accdb", in any case, gets the ACE provider, and every other extension, .mdb
+            ' included, gets Jet. With no file, the provider is left as it was.
             If .DataSource <> "" Then
-                Select Case System.IO.Path.GetExtension(.DataSource)
+                Select Case System.IO.Path.GetExtension(.DataSource).ToLowerInvariant()
                     Case ".accdb" : .Provider = "Microsoft.ACE.OLEDB.12.0"
                     Case Else : .Provider = "Microsoft.Jet.OLEDB.4.0"
                 End Select

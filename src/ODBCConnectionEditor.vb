@@ -61,14 +61,15 @@ Public Class ODBCConnectionEditor
 	End Function
 
 	Public Overrides Sub ShowAdvancedProperties()
-		Dim frmADV As AdvancedPropertiesDialog = New AdvancedPropertiesDialog
-		UpdateCSB()
-		' The dialog gets a copy, so Cancel leaves _csb untouched.
-		frmADV.ConnectionProperties = New Odbc.OdbcConnectionStringBuilder(_csb.ConnectionString)
-		If frmADV.ShowDialog(Me) = DialogResult.OK Then
-			Me._csb.ConnectionString = frmADV.ConnectionProperties.ConnectionString
-			UpdateControls()
-		End If
+		Using frmADV As AdvancedPropertiesDialog = New AdvancedPropertiesDialog
+			UpdateCSB()
+			' The dialog gets a copy, so Cancel leaves _csb untouched.
+			frmADV.ConnectionProperties = New Odbc.OdbcConnectionStringBuilder(_csb.ConnectionString)
+			If frmADV.ShowDialog(Me) = DialogResult.OK Then
+				Me._csb.ConnectionString = frmADV.ConnectionProperties.ConnectionString
+				UpdateControls()
+			End If
+		End Using
 	End Sub
 
 	''' <summary>

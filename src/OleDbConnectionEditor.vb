@@ -68,14 +68,15 @@ Public Class OleDBConnectionEditor
     End Function
 
     Public Overrides Sub ShowAdvancedProperties()
-        Dim dlg As New AdvancedPropertiesDialog
-        UpdateCSB()
-        ' The dialog edits a copy, so Cancel leaves _csb untouched.
-        dlg.ConnectionProperties = New OleDbConnectionStringBuilder(_csb.ConnectionString)
-        If dlg.ShowDialog(Me) = DialogResult.OK Then
-            _csb.ConnectionString = dlg.ConnectionProperties.ConnectionString
-            UpdateControls()
-        End If
+        Using dlg As New AdvancedPropertiesDialog
+            UpdateCSB()
+            ' The dialog edits a copy, so Cancel leaves _csb untouched.
+            dlg.ConnectionProperties = New OleDbConnectionStringBuilder(_csb.ConnectionString)
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                _csb.ConnectionString = dlg.ConnectionProperties.ConnectionString
+                UpdateControls()
+            End If
+        End Using
 
     End Sub
 
