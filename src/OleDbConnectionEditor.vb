@@ -81,41 +81,40 @@ Public Class OleDBConnectionEditor
     End Sub
 
     Private Sub UpdateCSB()
-        Dim sTmp As String = ""
-
-        ' Tab 0 is Simple Mode. It rebuilds _csb only from the visible fields, so keys with no
-        ' field there (for example ones set in the advanced dialog) are dropped.
+        ' Tab 0 is Simple Mode. It writes the visible fields into _csb through the builder, which
+        ' quotes a value that holds ";" or "=". Keys with no field there (for example ones set in
+        ' the advanced dialog) are kept, and a field's key that is not written is removed.
         If MainOleDBTab.SelectedIndex = 0 Then
-            _csb = New OleDbConnectionStringBuilder
+            For Each sKey As String In New String() {"Location", "Integrated Security", "User ID", "Password", "Initial Catalog"}
+                _csb.Remove(sKey)
+            Next
 
-            sTmp = "Provider = " & OleDbProvidersCombo.SelectedValue & ";"
-            sTmp = sTmp & "Data Source = " & DataSourceTextBox.Text & ";"
+            _csb("Provider") = OleDbProvidersCombo.SelectedValue
+            _csb("Data Source") = DataSourceTextBox.Text
 
             If Me.HasLocation Then
-                sTmp = sTmp & "Location = " & LocationTextBox.Text & ";"
+                _csb("Location") = LocationTextBox.Text
             End If
 
             If Me.HasIntegratedSec Then
                 ' Must add separately or you will get an overloaded method error
-                sTmp += ("Integrated Security = " & IIf(WindowsSecRadioButton.Checked = True, "SSPI", "") & ";")
+                _csb("Integrated Security") = IIf(WindowsSecRadioButton.Checked = True, "SSPI", "")
             End If
 
             ' The user fields are disabled while Windows sign-in is checked, so no credentials are
             ' written then.
             If HasUserAndPassword AndAlso UserNameTextBox.Enabled Then
-                sTmp = sTmp & "User ID = " & UserNameTextBox.Text & ";"
-                sTmp = sTmp & "Password = " & PasswordTextBox.Text & ";"
+                _csb("User ID") = UserNameTextBox.Text
+                _csb("Password") = PasswordTextBox.Text
             End If
 
             If HasPersistSecInfo Then
-                sTmp += ("Persist security Info=true;")
+                _csb("Persist security Info") = "true"
             End If
 
             If HasInitialCatalog Then
-                sTmp = sTmp & "Initial Catalog = " & InitialCatalogTextBox.Text & ";"
+                _csb("Initial Catalog") = InitialCatalogTextBox.Text
             End If
-
-            _csb.ConnectionString = sTmp
         Else
             _csb = New OleDbConnectionStringBuilder
             _csb.ConnectionString = CnnStrTextBox.Text
