@@ -65,7 +65,7 @@ Friend Class DBConnectionDialogForm
             If _CurrentEditor Is Nothing Then
                 Return _TempCnnStr
             End If
-            Return (_CurrentEditor.ConnectionString)
+            Return _CurrentEditor.ConnectionString
         End Get
         Set(ByVal value As String)
             If _CurrentEditor Is Nothing Then

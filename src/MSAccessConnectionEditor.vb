@@ -25,8 +25,7 @@ Public Class MSAccessConnectionEditor
     ' Returns the default size for this editor.
     Public Overrides ReadOnly Property PreferedSize() As Size
         Get
-            Dim s As New Size(411, 111)
-            Return s
+            Return New Size(411, 111)
         End Get
     End Property
 

@@ -26,8 +26,7 @@ Public Class OleDBConnectionEditor
     Public Overrides ReadOnly Property PreferedSize() As Size
         Get
             ' This matches the designer size of the control.
-            Dim s As New Size(310, 252)
-            Return s
+            Return New Size(310, 252)
         End Get
     End Property
 
@@ -48,7 +47,6 @@ Public Class OleDBConnectionEditor
 
 
         Dim cnn As OleDb.OleDbConnection
-        Dim ex As Exception
         Dim bRet As Boolean
 
         cnn = New OleDb.OleDbConnection(_csb.ConnectionString)
@@ -58,7 +56,7 @@ Public Class OleDBConnectionEditor
             cnn.Close()
             MessageBox.Show("Test connection succeeded.", "Connection Test", MessageBoxButtons.OK, MessageBoxIcon.Information)
             bRet = True
-        Catch ex
+        Catch ex As Exception
             MessageBox.Show("Test connection failed because of an error in initializing provider." & Chr(13) & Chr(10) & ex.Message, "Connection Test", MessageBoxButtons.OK, MessageBoxIcon.Error)
             bRet = False
         Finally
@@ -97,8 +95,7 @@ Public Class OleDBConnectionEditor
             End If
 
             If Me.HasIntegratedSec Then
-                ' Must add separately or you will get an overloaded method error
-                _csb("Integrated Security") = IIf(WindowsSecRadioButton.Checked = True, "SSPI", "")
+                _csb("Integrated Security") = IIf(WindowsSecRadioButton.Checked, "SSPI", "")
             End If
 
             ' The user fields are disabled while Windows sign-in is checked, so no credentials are
@@ -163,8 +160,6 @@ Public Class OleDBConnectionEditor
 
     Private Sub CheckProperties()
         Dim cnstr As New OleDbConnectionStringBuilder
-        Dim bHasSecInfo As Boolean = False
-        Dim sInitCat As String = ""
         ' The properties the builder exposes depend on this Provider value. That decides which
         ' fields are shown.
         cnstr.Provider = OleDbProvidersCombo.SelectedValue
@@ -236,7 +231,7 @@ Public Class OleDBConnectionEditor
 
     Private Sub LoadProviders()
         ' Get the list of OleDb providers available to the system
-        Dim dt As New DataTable
+        Dim dt As DataTable
 
         ' Providers are queried only once per control.
         If OleDbProvidersCombo.Items.Count > 0 Then
