@@ -57,7 +57,7 @@ Public Class OleDBConnectionEditor
             MessageBox.Show("Test connection succeeded.", "Connection Test", MessageBoxButtons.OK, MessageBoxIcon.Information)
             bRet = True
         Catch ex As Exception
-            MessageBox.Show("Test connection failed because of an error in initializing provider." & Chr(13) & Chr(10) & ex.Message, "Connection Test", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Test connection failed because of an error in initializing provider." & ControlChars.NewLine & ex.Message, "Connection Test", MessageBoxButtons.OK, MessageBoxIcon.Error)
             bRet = False
         Finally
             Me.Cursor = Cursors.Default
@@ -149,7 +149,7 @@ Public Class OleDBConnectionEditor
     End Sub
     Private Function PrettyFormat(ByVal sConnectionString As String)
         ' For example "a=1;b=2" becomes "a=1;" CRLF "b=2", giving one pair per line.
-        Return sConnectionString.Replace(";", ";" & Chr(13) & Chr(10))
+        Return sConnectionString.Replace(";", ";" & ControlChars.NewLine)
     End Function
 
     Private Sub OleDBProvidersCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OleDbProvidersCombo.SelectedIndexChanged
